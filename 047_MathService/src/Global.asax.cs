@@ -14,6 +14,10 @@ namespace MathService
             InitializeComponent();
         }
 
+        private void InitializeComponent()
+        {
+        }
+
         /// <summary>
         /// Runs once when the application domain starts, before any request is served.
         /// </summary>

@@ -8,6 +8,8 @@ namespace MathService
     /// </summary>
     public partial class MathService : System.Web.Services.WebService
     {
+        private System.ComponentModel.IContainer components = null;
+
         public MathService()
         {
             InitializeComponent();

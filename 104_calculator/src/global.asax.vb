@@ -14,6 +14,9 @@ Partial Public Class [Global]
 
     End Sub
 
+    Private Sub InitializeComponent()
+    End Sub
+
 #End Region
 
     ''' <summary>

@@ -34,9 +34,9 @@ Public Class frmTetris
             Once = False
             If Gdi Is Nothing Then
                 Gdi = CreateGraphics()
-                imgBoard = Image.FromFile(Application.StartupPath & "\res\tetrisbrd.bmp")
-                imgStick = Image.FromFile(Application.StartupPath & "\res\blue.bmp")
-                imgBack = Image.FromFile(Application.StartupPath & "\res\white.bmp")
+                imgBoard = Image.FromFile(Application.StartupPath & "/res/tetrisbrd.bmp")
+                imgStick = Image.FromFile(Application.StartupPath & "/res/blue.bmp")
+                imgBack = Image.FromFile(Application.StartupPath & "/res/white.bmp")
 
                 Game = New clsTetris(Me)
                 intBoardX = 10

@@ -34,8 +34,8 @@ Public Class wsTetris
 
     <WebMethod()> Public Sub StoreScore(ByVal strName As String, ByVal intScore As Integer)
 
-        ' Make the connection with SQL Server
-        Dim objConn As New SqlClient.SqlConnection("Data Source=192.168.1.20;Integrated Security=SSPI;Initial Catalog=nettetris")
+        ' Make the connection with the database that web.config names
+        Dim objConn As New SqlClient.SqlConnection(System.Configuration.ConfigurationManager.ConnectionStrings("nettetris").ConnectionString)
         objConn.Open()
 
         ' Check if the name already exists in the database 

@@ -1,0 +1,1 @@
+<%@ Application Inherits="예제_12_3.Global" %>

@@ -1,0 +1,1 @@
+CREATE TABLE score (name TEXT, score INTEGER);

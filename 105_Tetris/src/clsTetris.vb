@@ -124,14 +124,16 @@ Public Class clsTetris
     End Sub
 
     ''' <summary>
-    ''' Ends a running game and stores the player's name and score through the score service.
+    ''' Ends a running game and stores the player's name and score through the score service
+    ''' that the game's own config file names.
     ''' </summary>
     Public Sub EndGame()
         If Not blnPlaying Then Return
         blnPlaying = False
         tmrFall.Stop()
+        Dim config = ConfigurationManager.OpenExeConfiguration(GetType(clsTetris).Assembly.Location)
         Dim ws As New wsfScore.wsTetris
-        ws.Url = ConfigurationManager.AppSettings("wsTetrisUrl")
+        ws.Url = config.AppSettings.Settings("wsTetrisUrl").Value
         ws.StoreScore(frm.strName, intScore)
     End Sub
 End Class

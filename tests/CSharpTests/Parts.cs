@@ -78,7 +78,7 @@ public static class Parts
     /// <summary>
     /// Runs a Windows Forms program's Main on a UI thread and takes one step of script at each tick
     /// of a timer there, so that a step can wait for a window, and modal dialogs keep the ticks
-    /// coming; at the script's end the program's windows close.
+    /// coming; after the script the program's windows close.
     /// </summary>
     public static void Drive(MethodInfo main, Func<IEnumerable<object>> script)
     {
@@ -87,26 +87,30 @@ public static class Parts
         {
             var steps = script().GetEnumerator();
             var timer = new System.Windows.Forms.Timer { Interval = 100 };
-            var busy = false;
+            bool busy = false, ended = false;
             timer.Tick += (s, e) =>
             {
                 if (busy) return;
                 busy = true;
                 try
                 {
-                    if (!steps.MoveNext()) { timer.Stop(); Application.Exit(); }
+                    // The program ends a tick after the script, once a closed dialog's loop is left.
+                    if (ended) { timer.Stop(); Application.Exit(); }
+                    ended = ended || !steps.MoveNext();
                 }
-                catch (Exception ex) { failure = ex; timer.Stop(); Application.Exit(); }
+                catch (Exception ex) { failure = ex; ended = true; }
                 busy = false;
             };
             timer.Start();
-            main.Invoke(null, main.GetParameters().Length == 0 ? null : new object[] { new string[0] });
+            try { main.Invoke(null, main.GetParameters().Length == 0 ? null : new object[] { new string[0] }); }
+            catch (Exception ex) when (failure == null) { failure = ex; }
             timer.Dispose();
         });
         ui.SetApartmentState(ApartmentState.STA);
         ui.Start();
-        Assert.True(ui.Join(TimeSpan.FromSeconds(60)), "the program did not end");
+        var closed = ui.Join(TimeSpan.FromSeconds(60));
         if (failure != null) throw new Exception("step failed", failure);
+        Assert.True(closed, "the program did not end");
     }
 
     /// <summary>The open window of the given type, once there is one.</summary>

@@ -77,6 +77,7 @@ public class MediaPlayerTests
         var file = Path.GetTempFileName();
         var played = new List<string>();
         Parts.Drive(Main, () => Opened((window, player, check) => Play(window, player)));
+        File.Delete(file);
         Assert.Equal(new[] { file, file, file, file }, played);
 
         IEnumerable<object> Play(Form window, AxMediaPlayer.AxMediaPlayer player)
@@ -108,13 +109,13 @@ public class MediaPlayerTests
     [Fact]
     public void ExitClosesTheWindowAndEndsTheProgram()
     {
-        Form closed = null;
+        var closed = false;
         Parts.Drive(Main, () => Opened((window, player, check) =>
         {
             window.Menu.MenuItems[0].MenuItems[2].PerformClick();
-            closed = window;
+            closed = window.IsDisposed;
             return new object[0];
         }));
-        Assert.True(closed.IsDisposed);
+        Assert.True(closed);
     }
 }

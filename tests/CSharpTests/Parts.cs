@@ -28,7 +28,7 @@ public static class Parts
     }
 
     /// <summary>Runs a console part's built program with input on standard input; returns its output.</summary>
-    public static string Run(string part, string input, string args = "", int exitCode = 0)
+    public static string Run(string part, string input, string args = "")
     {
         var bin = Path.Combine(Root, part, Directory.Exists(Path.Combine(Root, part, "example")) ? "example" : "src", "bin");
         using (var p = Start("mono", Directory.GetFiles(bin, "*.exe")[0] + " " + args))
@@ -38,7 +38,7 @@ public static class Parts
             var output = p.StandardOutput.ReadToEndAsync();
             var error = p.StandardError.ReadToEnd();
             p.WaitForExit();
-            Assert.True(exitCode == p.ExitCode, error);
+            Assert.True(p.ExitCode == 0, error);
             return output.Result;
         }
     }

@@ -16,7 +16,7 @@ public static class Parts
 {
     public static readonly string Root = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../.."));
 
-    static Process Start(string file, string args)
+    public static Process Start(string file, string args)
     {
         var start = new ProcessStartInfo(file, args)
         {
@@ -28,10 +28,9 @@ public static class Parts
     }
 
     /// <summary>Runs a console part's built program with input on standard input; returns its output.</summary>
-    public static string Run(string part, string input, string args = "")
+    public static string Run(string part, string input)
     {
-        var bin = Path.Combine(Root, part, Directory.Exists(Path.Combine(Root, part, "example")) ? "example" : "src", "bin");
-        using (var p = Start("mono", Directory.GetFiles(bin, "*.exe")[0] + " " + args))
+        using (var p = Start("mono", Directory.GetFiles(Path.Combine(Root, part, "src", "bin"), "*.exe")[0]))
         {
             p.StandardInput.Write(input);
             p.StandardInput.Close();

@@ -91,7 +91,8 @@ public class ScoreClientTests : IClassFixture<ScoreServiceHost>
     public void ExampleStoresTheScoreItIsGiven()
     {
         var name = "client-" + Guid.NewGuid().ToString("N");
-        Parts.Run("082_TetrisWebReference1", "", name + " 1200");
+        using (var example = Parts.Start(Path.Combine(Parts.Root, "run"), "082_TetrisWebReference1 " + name + " 1200"))
+            example.WaitForExit();
         using (var db = new SqliteConnection("Data Source=" + Path.Combine(Parts.Root, "106_wsTetris/src/App_Data/nettetris.db")))
         {
             db.Open();

@@ -8,8 +8,7 @@ class AgeReader
         int age = 0;
 
         Console.Write("당신의 나이를 입력하세요:");
-        // Console.Read returns one character's code, not the parsed number; "25" yields 50.
-        age = Console.Read();
+        int.TryParse(Console.ReadLine(), out age);
         Console.WriteLine("당신의 나이는 {0}세 입니다.", age);
     }
 }

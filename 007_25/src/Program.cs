@@ -37,10 +37,12 @@ namespace 예제2_5
 			struct_name transaction;
 			transaction.name = Console.ReadLine();
 			Console.Write("입금은(1) 출금은(2) 입니다:");
-			transaction.flag = int.Parse(Console.ReadLine());
+			int.TryParse(Console.ReadLine(), out transaction.flag);
 			Console.Write("금액을 입력해주세요:");
-			// int.Parse caps amounts at int range despite the long field.
-			transaction.account = int.Parse(Console.ReadLine());
+			// A flag or amount that is not a number leaves the flag at 0, which prints the retry
+			// message.
+			if (!long.TryParse(Console.ReadLine(), out transaction.account))
+				transaction.flag = 0;
 			transaction.Output();
 		}
 	}

@@ -30,11 +30,12 @@ namespace 예제5_5
 			struct_name t;
 			t.name=Console.ReadLine();
 			Console.Write("입금은(1) 출금은(2) 입니다:");
-			// Any flag other than 1 or 2 reaches Output's retry message; non-numeric input throws
-			// FormatException here.
-			t.flag=int.Parse(Console.ReadLine());
+			// Any flag other than 1 or 2 reaches Output's retry message, as does a flag or amount
+			// that is not a number, which leaves the flag at 0.
+			int.TryParse(Console.ReadLine(), out t.flag);
 			Console.Write("금액을 입력해주세요:");
-			t.account=long.Parse(Console.ReadLine());
+			if(!long.TryParse(Console.ReadLine(), out t.account))
+				t.flag=0;
 			t.Output();
 		}
 	}

@@ -2,9 +2,9 @@ using System.Windows.Forms;
 
 namespace ConsoleApplication1
 {
-    public class Form1 : Form
+    public class Program : Form
     {
-        public Form1()
+        public Program()
         {
 
         }

@@ -9,20 +9,20 @@ namespace 예제2_4
         {
             string name;
             int flag;
-            int account;
+            long account;
 
             Console.WriteLine("닷넷은행에 오신것을 환영합니다.");
             Console.Write("성함을 입력해주세요:");
             name = Console.ReadLine();
 
             Console.Write("입금은(1) 출금은(2) 입니다:");
-            // int.Parse throws on empty or non-numeric input, ending the program before any amount
-            // is asked.
-            flag = int.Parse(Console.ReadLine());
+            int.TryParse(Console.ReadLine(), out flag);
 
             Console.Write("금액을 입력해주세요:");
-            // An int amount widens to long when passed to input.
-            account = int.Parse(Console.ReadLine());
+            // A flag or amount that is not a number leaves the flag at 0, which prints the
+            // re-check message.
+            if (!long.TryParse(Console.ReadLine(), out account))
+                flag = 0;
 
             BANK bank = new BANK();
             bank.input(name, account, flag);

@@ -11,11 +11,14 @@ namespace 예제5_4
             Console.Write("성함을 입력해주세요:");
             String name = Console.ReadLine();
             Console.Write("입금은(1) 출금은(2) 입니다:");
-            int flag = int.Parse(Console.ReadLine());
+            int flag;
+            int.TryParse(Console.ReadLine(), out flag);
             Console.Write("금액을 입력해주세요:");
-            // int.Parse throws FormatException on non-numeric input; the amount is widened to long
-            // when passed to input.
-            int account = int.Parse(Console.ReadLine());
+            // A flag or amount that is not a number leaves the flag at 0, which prints the retry
+            // message.
+            long account;
+            if (!long.TryParse(Console.ReadLine(), out account))
+                flag = 0;
 
             BANK bank = new BANK();
 

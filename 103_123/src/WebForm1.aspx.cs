@@ -143,12 +143,12 @@ namespace 예제_12_3
 				// prompt.
 				if (Label_total.Text != "")
 				{
-					// The entry is combined with the held operand by this button's own operation,
-					// e.g. 5 and 3 give 8, which becomes the new held operand.
-					total = Convert.ToInt64(Label_val.Text) + Convert.ToInt64(Label_total.Text);
-					Label_val.Text = total.ToString();
+					// The pending operator is applied first, as "=" does, e.g. 9 - 4 gives 5, which
+					// becomes the new held operand; this button's operator then waits.
+					Button11_Click(sender, e);
+					Label_val.Text = Label_total.Text;
 					Label_total.Text = "";
-					Label_cmd.Text = "";
+					Label_oper.Text = Button12.Text;
 				}
 			}
 			else if (Label_total.Text != "")
@@ -171,10 +171,10 @@ namespace 예제_12_3
 			{
 				if (Label_total.Text != "")
 				{
-					total = Convert.ToInt64(Label_val.Text) - Convert.ToInt64(Label_total.Text);
-					Label_val.Text = total.ToString();
+					Button11_Click(sender, e);
+					Label_val.Text = Label_total.Text;
 					Label_total.Text = "";
-					Label_cmd.Text = "";
+					Label_oper.Text = Button13.Text;
 				}
 			}
 			else if (Label_total.Text != "")
@@ -195,10 +195,10 @@ namespace 예제_12_3
 			{
 				if (Label_total.Text != "")
 				{
-					total = Convert.ToInt64(Label_val.Text) * Convert.ToInt64(Label_total.Text);
-					Label_val.Text = total.ToString();
+					Button11_Click(sender, e);
+					Label_val.Text = Label_total.Text;
 					Label_total.Text = "";
-					Label_cmd.Text = "";
+					Label_oper.Text = Button14.Text;
 				}
 			}
 			else if (Label_total.Text != "")
@@ -219,12 +219,10 @@ namespace 예제_12_3
 			{
 				if (Label_total.Text != "")
 				{
-					// Integer division truncates toward zero, e.g. 7 / 2 gives 3, and an entry of
-					// 0 throws DivideByZeroException.
-					total = Convert.ToInt64(Label_val.Text) / Convert.ToInt64(Label_total.Text);
-					Label_val.Text = total.ToString();
+					Button11_Click(sender, e);
+					Label_val.Text = Label_total.Text;
 					Label_total.Text = "";
-					Label_cmd.Text = "";
+					Label_oper.Text = Button15.Text;
 				}
 			}
 			else if (Label_total.Text != "")
@@ -266,6 +264,8 @@ namespace 예제_12_3
 						break;
 
 					case "/":
+						// Integer division truncates toward zero, e.g. 7 / 2 gives 3, and an entry
+						// of 0 throws DivideByZeroException.
 						total = Convert.ToInt64(Label_val.Text) / Convert.ToInt64(Label_total.Text);
 						Label_total.Text = total.ToString();
 						break;

@@ -38,15 +38,23 @@ Public Class Calculator
     End Sub
 
     ''' <summary>
-    ''' Assigning the Integer to Text compiles only with Option Strict Off. No handler on this
-    ''' page catches CInt failures.
+    ''' Assigning the Integer to Text compiles only with Option Strict Off. A blank or
+    ''' non-numeric value asks for numbers in txtResult.
     ''' </summary>
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-	txtResult.Text = CInt(txtValue1.Text) + CInt(txtValue2.Text)
+	If IsNumeric(txtValue1.Text) AndAlso IsNumeric(txtValue2.Text) Then
+	    txtResult.Text = CInt(txtValue1.Text) + CInt(txtValue2.Text)
+	Else
+	    txtResult.Text = "숫자를 입력하세요"
+	End If
     End Sub
 
     Private Sub btnSubtract_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubtract.Click
-	txtResult.Text = CInt(txtValue1.Text) - CInt(txtValue2.Text)
+	If IsNumeric(txtValue1.Text) AndAlso IsNumeric(txtValue2.Text) Then
+	    txtResult.Text = CInt(txtValue1.Text) - CInt(txtValue2.Text)
+	Else
+	    txtResult.Text = "숫자를 입력하세요"
+	End If
     End Sub
 
     ''' <summary>
@@ -54,7 +62,11 @@ Public Class Calculator
     ''' gives NaN.
     ''' </summary>
     Private Sub btnDivide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDivide.Click
-	txtResult.Text = CInt(txtValue1.Text) / CInt(txtValue2.Text)
+	If IsNumeric(txtValue1.Text) AndAlso IsNumeric(txtValue2.Text) Then
+	    txtResult.Text = CInt(txtValue1.Text) / CInt(txtValue2.Text)
+	Else
+	    txtResult.Text = "숫자를 입력하세요"
+	End If
     End Sub
 
     ''' <summary>
@@ -62,7 +74,11 @@ Public Class Calculator
     ''' and throws OverflowException instead of wrapping.
     ''' </summary>
     Private Sub btnMultiply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMultiply.Click
-	txtResult.Text = CInt(txtValue1.Text) * CInt(txtValue2.Text)
+	If IsNumeric(txtValue1.Text) AndAlso IsNumeric(txtValue2.Text) Then
+	    txtResult.Text = CInt(txtValue1.Text) * CInt(txtValue2.Text)
+	Else
+	    txtResult.Text = "숫자를 입력하세요"
+	End If
     End Sub
 
 End Class

@@ -39,7 +39,7 @@ Partial Public Class [Global]
     End Sub
 
     ''' <summary>
-    ''' Nothing here clears the error, so CInt failures from the pages keep the default error
+    ''' Nothing here clears the error, so CInt overflows from the pages keep the default error
     ''' handling.
     ''' </summary>
     Sub Application_Error(ByVal sender As Object, ByVal e As EventArgs)

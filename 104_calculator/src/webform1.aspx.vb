@@ -38,16 +38,24 @@ Public Class WebForm1
     End Sub
 
     ''' <summary>
-    ''' CInt throws InvalidCastException on blank or non-numeric text and OverflowException
+    ''' Blank or non-numeric text asks for numbers in txtResult; CInt throws OverflowException
     ''' outside the Integer range. Fractions round to even, so "2.5" becomes 2 and "3.5" becomes
     ''' 4. A sum beyond the Integer range also throws.
     ''' </summary>
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-	txtResult.Text = CInt(txtValue1.Text) + CInt(txtValue2.Text)
+	If IsNumeric(txtValue1.Text) AndAlso IsNumeric(txtValue2.Text) Then
+	    txtResult.Text = CInt(txtValue1.Text) + CInt(txtValue2.Text)
+	Else
+	    txtResult.Text = "숫자를 입력하세요"
+	End If
     End Sub
 
     Private Sub btnSubtract_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubtract.Click
-	txtResult.Text = CInt(txtValue1.Text) - CInt(txtValue2.Text)
+	If IsNumeric(txtValue1.Text) AndAlso IsNumeric(txtValue2.Text) Then
+	    txtResult.Text = CInt(txtValue1.Text) - CInt(txtValue2.Text)
+	Else
+	    txtResult.Text = "숫자를 입력하세요"
+	End If
     End Sub
 
     ''' <summary>
@@ -55,11 +63,19 @@ Public Class WebForm1
     ''' NaN rather than an exception.
     ''' </summary>
     Private Sub btnDivide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDivide.Click
-	txtResult.Text = CInt(txtValue1.Text) / CInt(txtValue2.Text)
+	If IsNumeric(txtValue1.Text) AndAlso IsNumeric(txtValue2.Text) Then
+	    txtResult.Text = CInt(txtValue1.Text) / CInt(txtValue2.Text)
+	Else
+	    txtResult.Text = "숫자를 입력하세요"
+	End If
     End Sub
 
     Private Sub btnMultiply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMultiply.Click
-	txtResult.Text = CInt(txtValue1.Text) * CInt(txtValue2.Text)
+	If IsNumeric(txtValue1.Text) AndAlso IsNumeric(txtValue2.Text) Then
+	    txtResult.Text = CInt(txtValue1.Text) * CInt(txtValue2.Text)
+	Else
+	    txtResult.Text = "숫자를 입력하세요"
+	End If
     End Sub
 
 End Class

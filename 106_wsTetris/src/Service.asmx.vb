@@ -37,32 +37,34 @@ Public Class wsTetris
         ' Make the connection with the database that web.config names
         Dim objConn As New SqlClient.SqlConnection(System.Configuration.ConfigurationManager.ConnectionStrings("nettetris").ConnectionString)
         objConn.Open()
+        Try
 
-        ' Check if the name already exists in the database 
-        Dim objReader As SqlClient.SqlDataReader
-        Dim objCmd As SqlClient.SqlCommand
+            ' Check if the name already exists in the database 
+            Dim objReader As SqlClient.SqlDataReader
+            Dim objCmd As SqlClient.SqlCommand
 
-        objCmd = objConn.CreateCommand()
-        objCmd.Parameters.AddWithValue("@name", Trim(strName))
-        objCmd.Parameters.AddWithValue("@score", intScore)
-        objCmd.CommandText = "SELECT count(*) as ScoreExist FROM score WHERE name = @name"
+            objCmd = objConn.CreateCommand()
+            objCmd.Parameters.AddWithValue("@name", Trim(strName))
+            objCmd.Parameters.AddWithValue("@score", intScore)
+            objCmd.CommandText = "SELECT count(*) as ScoreExist FROM score WHERE name = @name"
 
-        objReader = objCmd.ExecuteReader()
-        objReader.Read()
-        Dim objScoreExist As Object = objReader.GetValue(0)
-        objReader.Close()
-        Select Case objScoreExist
-            Case 0
-                ' If not, insert a new row
-                objCmd.CommandText = "Insert into score (name, score) values ( @name, @score)"
-                objCmd.ExecuteNonQuery()
-            Case 1
-                ' Otherwise, update the existing score for this player
-                objCmd.CommandText = "UPDATE score SET score = @score WHERE name = @name"
-                objCmd.ExecuteNonQuery()
-        End Select
-
-        objConn.Close()
+            objReader = objCmd.ExecuteReader()
+            objReader.Read()
+            Dim objScoreExist As Object = objReader.GetValue(0)
+            objReader.Close()
+            Select Case objScoreExist
+                Case 0
+                    ' If not, insert a new row
+                    objCmd.CommandText = "Insert into score (name, score) values ( @name, @score)"
+                    objCmd.ExecuteNonQuery()
+                Case 1
+                    ' Otherwise, update the existing score for this player
+                    objCmd.CommandText = "UPDATE score SET score = @score WHERE name = @name"
+                    objCmd.ExecuteNonQuery()
+            End Select
+        Finally
+            objConn.Close()
+        End Try
     End Sub
 
 End Class

@@ -12,7 +12,7 @@ public class ButtonWindowTests
     public void ButtonShowsTheWindowsTitleInAMessageBox()
     {
         string shown = null;
-        Parts.Drive(typeof(ConsoleApplication1.Form1).GetMethod("Main"), Script);
+        Parts.Drive(typeof(ConsoleApplication1.Form1).Assembly.EntryPoint, Script);
         Assert.Equal("C#은 신기해!", shown);
 
         IEnumerable<object> Script()

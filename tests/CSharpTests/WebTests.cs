@@ -62,6 +62,8 @@ public class CalculatorPageTests : IClassFixture<CalculatorHost>
     [Theory]
     [InlineData("12+30=", "42")]
     [InlineData("7/2=", "3")]
+    [InlineData("9-4+2=", "7")]
+    [InlineData("2+8-3=", "7")]
     public void ShowsTheResult(string keys, string result)
     {
         Assert.Equal(result, Label(Press(keys), "Label_total"));

@@ -2,7 +2,7 @@ using System;
 
 namespace 예제2_5
 { //Program.cs
-	public struct struct_name
+	public struct BANK
 	{
 		public int flag;
 		public long account;
@@ -34,7 +34,7 @@ namespace 예제2_5
 			Console.Write("성함을 입력해주세요:");
 			// Declared without new, so the compiler allows Output() only after every field is
 			// assigned; a new field needs its own assignment first.
-			struct_name transaction;
+			BANK transaction;
 			transaction.name = Console.ReadLine();
 			Console.Write("입금은(1) 출금은(2) 입니다:");
 			int.TryParse(Console.ReadLine(), out transaction.flag);

@@ -2,7 +2,7 @@ using System;
 
 namespace 예제5_5
 {
-	public struct struct_name
+	public struct BANK
 	{
 		public int flag;
 		public long account;
@@ -27,7 +27,7 @@ namespace 예제5_5
 			Console.Write("성함을 입력해주세요:");
 			// Each field is assigned before Output is called; a local struct must be fully
 			// assigned before a method call on it, or it won't compile.
-			struct_name t;
+			BANK t;
 			t.name=Console.ReadLine();
 			Console.Write("입금은(1) 출금은(2) 입니다:");
 			// Any flag other than 1 or 2 reaches Output's retry message, as does a flag or amount

@@ -12,7 +12,7 @@ namespace 예제5_14
             // assigned after the call.
             string sa;
             int    a;
-            c1.ref_method(out sa,out a);
+            c1.out_method(out sa,out a);
             Console.WriteLine("out int a의 값은 : {0}" , a);
             Console.WriteLine("out string s의 값은 : {0}", sa);
 

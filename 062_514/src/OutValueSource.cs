@@ -5,7 +5,7 @@ namespace 예제5_14
         /// <summary>
         /// Both out parameters must be assigned before every return, or the method won't compile.
         /// </summary>
-        public void ref_method(out string s, out int a)
+        public void out_method(out string s, out int a)
         {
             s = "홍길동 입니다.";
             a = 10;

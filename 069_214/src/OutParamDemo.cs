@@ -8,7 +8,7 @@ namespace 예제2_14
        /// Every out parameter must be assigned before the method returns; the compiler rejects any
        /// path that leaves s or a unset.
        /// </summary>
-       public void ref_method(out string s, out int a)
+       public void out_method(out string s, out int a)
        {
           s = "홍길동 입니다.";
           a = 10;
@@ -21,11 +21,11 @@ namespace 예제2_14
          {
             OutParamSource tclass = new OutParamSource();
 
-            // No initial value is needed because passing them as out guarantees ref_method assigns
+            // No initial value is needed because passing them as out guarantees out_method assigns
             // both before they are read.
             string a;
             int b;
-            tclass.ref_method(out a,out b);
+            tclass.out_method(out a,out b);
 
             // The arguments are swapped on purpose: b holds the int and a holds the string,
             // matching the labels.

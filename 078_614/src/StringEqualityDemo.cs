@@ -13,7 +13,7 @@ namespace 예제6_14
             string b = "Hello C#";
             // For strings, == compares characters rather than references, so equal text always
             // prints the message.
-            if ((a == b))
+            if (a == b)
             {
                 System.Console.WriteLine("같다.");
             }

@@ -29,7 +29,6 @@ namespace 예제_7_3
     
         static void button1_Click(object sender, EventArgs arg)
         {
-            Button Btn= (Button)sender;
             Console.WriteLine(" 버튼 클릭 !!! 이벤트 발생");
         }
     }
